@@ -16,10 +16,10 @@ Public Class DI5_CaptionBar
             Return mbRTL
         End Get
         Set(ByVal Value As Boolean)
-            mbRTL = Value
-            If mbRTL Then
-                PictureBox1.Image.RotateFlip(System.Drawing.RotateFlipType.Rotate180FlipNone)
+            If mbRTL <> Value Then
+                PictureBox1.Image.RotateFlip(System.Drawing.RotateFlipType.RotateNoneFlipX)
             End If
+            mbRTL = Value
 
             ' Mirroring the panel moves the icon and both captions to the opposite sides.
             panelCaptions.Mirrored = mbRTL
@@ -35,7 +35,9 @@ Public Class DI5_CaptionBar
             ' Setting a caption also resets its font and replaces the designer font: Arial 10 bold
             ' here, and Arial 8 regular for the right caption.
             lblCapLeft.Text = CType(Value, String)
+            Dim oldFont As Font = lblCapLeft.Font
             lblCapLeft.Font = New Font("Arial", 10, FontStyle.Bold)
+            If Not oldFont Is Me.Font Then oldFont.Dispose()
         End Set
     End Property
 
@@ -45,7 +47,9 @@ Public Class DI5_CaptionBar
         End Get
         Set(ByVal Value As Object)
             lblCapRight.Text = CType(Value, String)
+            Dim oldFont As Font = lblCapRight.Font
             lblCapRight.Font = New Font("Arial", 8, FontStyle.Regular)
+            If Not oldFont Is Me.Font Then oldFont.Dispose()
         End Set
     End Property
 End Class

@@ -45,7 +45,7 @@ Public Class CaptionBarTests
     End Sub
 
     <Fact>
-    Public Sub RtlRotatesIconAndMirrorsCaptions()
+    Public Sub RtlMirrorsIconAndCaptions()
         Dim bar As New DI5_CaptionBar.DI5_CaptionBar()
         Dim image As New Bitmap(17, 17)
         image.SetPixel(0, 0, Color.Red)
@@ -60,8 +60,13 @@ Public Class CaptionBarTests
         bar.diprop_RTL = True
         Assert.True(bar.diprop_RTL)
         Assert.True(panel.Mirrored)
-        Assert.Equal(Color.Red.ToArgb(), image.GetPixel(16, 16).ToArgb())
+        bar.diprop_RTL = True
+        Assert.Equal(Color.Red.ToArgb(), image.GetPixel(16, 0).ToArgb())
         Assert.Equal(0, image.GetPixel(0, 0).ToArgb())
+
+        bar.diprop_RTL = False
+        Assert.False(panel.Mirrored)
+        Assert.Equal(Color.Red.ToArgb(), image.GetPixel(0, 0).ToArgb())
     End Sub
 
     <Fact>
