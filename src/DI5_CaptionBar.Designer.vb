@@ -19,14 +19,14 @@ Partial Class DI5_CaptionBar
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    Friend WithEvents panlBottomLine As System.Windows.Forms.Panel
+    Friend WithEvents panelBottomLine As System.Windows.Forms.Panel
     Friend WithEvents panelCaptions As RTLPanel
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents lblCapLeft As System.Windows.Forms.Label
     Friend WithEvents lblCapRight As System.Windows.Forms.Label
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(DI5_CaptionBar))
-        Me.panlBottomLine = New System.Windows.Forms.Panel
+        Me.panelBottomLine = New System.Windows.Forms.Panel
         Me.panelCaptions = New RTLPanel
         Me.lblCapLeft = New System.Windows.Forms.Label
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
@@ -34,15 +34,15 @@ Partial Class DI5_CaptionBar
         Me.panelCaptions.SuspendLayout()
         Me.SuspendLayout()
         '
-        'panlBottomLine
+        'panelBottomLine
         '
-        Me.panlBottomLine.BackColor = System.Drawing.Color.LightGray
-        Me.panlBottomLine.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.panlBottomLine.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.panlBottomLine.Location = New System.Drawing.Point(0, 31)
-        Me.panlBottomLine.Name = "panlBottomLine"
-        Me.panlBottomLine.Size = New System.Drawing.Size(452, 1)
-        Me.panlBottomLine.TabIndex = 3
+        Me.panelBottomLine.BackColor = System.Drawing.Color.LightGray
+        Me.panelBottomLine.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.panelBottomLine.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.panelBottomLine.Location = New System.Drawing.Point(0, 31)
+        Me.panelBottomLine.Name = "panelBottomLine"
+        Me.panelBottomLine.Size = New System.Drawing.Size(452, 1)
+        Me.panelBottomLine.TabIndex = 3
         '
         'panelCaptions
         '
@@ -93,7 +93,7 @@ Partial Class DI5_CaptionBar
         '
         Me.BackColor = System.Drawing.Color.White
         Me.Controls.Add(Me.panelCaptions)
-        Me.Controls.Add(Me.panlBottomLine)
+        Me.Controls.Add(Me.panelBottomLine)
         Me.Name = "DI5_CaptionBar"
         Me.Size = New System.Drawing.Size(452, 32)
         Me.panelCaptions.ResumeLayout(False)

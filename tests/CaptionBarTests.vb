@@ -16,7 +16,7 @@ Public Class CaptionBarTests
             Assert.Equal("# Page Left Caption", bar.diprop_CaptionLeft)
             Assert.Equal("# Page Right Caption", bar.diprop_CaptionRight)
             Assert.True(Part(bar, "lblCapRight").Visible)
-            Dim line = Part(bar, "panlBottomLine")
+            Dim line = Part(bar, "panelBottomLine")
             Assert.True(line.Visible)
             Assert.Equal(bar.ClientSize.Height, line.Bottom)
         End Using
