@@ -32,8 +32,7 @@ Public Class RTLPanel
     End Property
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
-            Dim cp As New System.Windows.Forms.CreateParams
-            cp = MyBase.CreateParams()
+            Dim cp As System.Windows.Forms.CreateParams = MyBase.CreateParams()
             ' Mirror only at run time, so the designer keeps the normal layout. The second flag
             ' stops child windows from inheriting the mirroring.
             If Mirrored AndAlso Not Me.DesignMode Then
